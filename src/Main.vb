@@ -970,6 +970,7 @@ TrapError:
     ''' </summary>
     Private Sub ServerList_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ServerList.SelectionChanged
         'Event for select a server
+        If ServerList.CurrentRow Is Nothing Then Exit Sub
         VarsCfg.JoinServer = ServerList.Item(0, ServerList.CurrentRow.Index).Value
         ShowServerName.Text = VarsCfg.LangShowServerName & VarsCfg.JoinServer
     End Sub
