@@ -618,14 +618,14 @@ TrapError:
                 VarsCfg.cfgCustomPath = StrValue
 
             ' The saved name is matched against the Server column ignoring case; the first
-            ' matching row is selected.
+            ' matching row becomes the current row, the one CreateCommandLine reads.
             Case "server"
                 StrValue = Replace(StrValue, "server=", "", 1, -1, CompareMethod.Text)
 
                 Dim i As Integer
                 For i = 0 To (ServerList.Rows.Count - 1)
                     If LCase(ServerList.Item(0, i).Value) = LCase(StrValue) Then
-                        ServerList.Item(0, i).Selected = True
+                        ServerList.CurrentCell = ServerList.Item(0, i)
                         VarsCfg.JoinServer = ServerList.Item(0, i).Value
                         ShowServerName.Text = VarsCfg.LangShowServerName & VarsCfg.JoinServer
                         Exit For
@@ -1172,7 +1172,7 @@ TrapError:
                     ' Only after a reply to this check is a second ping sent, to read the
                     ' round-trip time and TTL: 32 ASCII bytes, DontFragment, 900 ms timeout. The
                     ' loop ends after it.
-                    If My.Computer.Network.Ping(strhttp & strURL, 2900) = True Then
+                    If My.Computer.Network.Ping(strURL, 2900) = True Then
                         Dim pingSender As New System.Net.NetworkInformation.Ping()
                         Dim options As New System.Net.NetworkInformation.PingOptions()
 
