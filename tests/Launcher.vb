@@ -18,6 +18,8 @@ Friend Module Launcher
     End Property
     Public Messages As New List(Of String)
     Public Reply As DialogResult = DialogResult.Yes
+    ''' <summary>What the next file or folder dialog is answered with.</summary>
+    Public Choice As String
     Public Folder As String
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private UiThread As Thread
@@ -57,6 +59,7 @@ Friend Module Launcher
 
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If box.GetType().Name = "DialogForm" AndAlso box.Visible Then Choose(box)
             If box.GetType().Name <> "MessageBoxForm" OrElse Not box.Visible Then Continue For
             Dim kind = box.GetType()
             Messages.Add(CStr(kind.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
@@ -65,6 +68,26 @@ Friend Module Launcher
             Dim pick = If(choice.FirstOrDefault(Function(b) b.DialogResult = Reply), choice.First())
             pick.PerformClick()
         Next
+    End Sub
+
+    Private Function Field(ByVal owner As Object, ByVal name As String) As Object
+        Dim kind = owner.GetType()
+        Do Until kind.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing
+            kind = kind.BaseType
+        Loop
+        Return kind.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+    End Function
+
+    ''' <summary>Answers a file dialog with Choice, or a folder dialog by selecting Choice in it.</summary>
+    Private Sub Choose(ByVal box As Form)
+        Dim dialog = Field(box, "owner")
+        If TypeOf dialog Is FileDialog Then
+            CType(Field(dialog, "fileNameComboBox"), ComboBox).Text = Choice
+            CType(Field(dialog, "openSaveButton"), Button).PerformClick()
+        Else
+            CType(dialog, FolderBrowserDialog).SelectedPath = Choice
+            CType(Field(dialog, "okButton"), Button).PerformClick()
+        End If
     End Sub
 
     ''' <summary>Lets the windows handle what is pending, for about the given time.</summary>
@@ -77,17 +100,26 @@ Friend Module Launcher
     End Sub
 
     ''' <summary>
-    ''' Closes every window and gives the launcher a new, empty folder (no dot in its path, as
-    ''' MakeClosePath reads a dot as the start of a file name) and the state it has at start.
+    ''' Gives the launcher a new, empty folder (no dot in its path, as MakeClosePath reads a dot as
+    ''' the start of a file name) and the state it has at start.
     ''' </summary>
     Sub Fresh()
+        Folder = Path.Combine("/tmp", "zenroRaTests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Folder)
+        Restart()
+    End Sub
+
+    ''' <summary>Closes every window and gives the launcher the state it has at start.</summary>
+    Sub Restart()
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             open.Dispose()
         Next
+        For Each made In GetType(zenroRa.My.MyProject.MyForms).GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim window = TryCast(made.GetValue(Forms), Form)
+            If window IsNot Nothing Then window.Dispose()
+        Next
         Messages.Clear()
         Reply = DialogResult.Yes
-        Folder = Path.Combine("/tmp", "zenroRaTests", Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Folder)
         zenroRa.VarsCfg.ApplicationPath = Folder
         zenroRa.VarsCfg.serverscount = 0
         zenroRa.VarsCfg.SteamIDCounter = 0
@@ -149,5 +181,30 @@ Friend Module Launcher
         Forms.Main.Show()
         Pump()
         Return Forms.Main
+    End Function
+
+    ''' <summary>
+    ''' A launcher with the four games (the first one's path naming nothing), addons and sound mods
+    ''' of games 2 and 4, two servers and the profiles given as name and lines.
+    ''' </summary>
+    Function Launch(ByVal ParamArray profiles()() As String) As zenroRa.Main
+        Fresh()
+        Dim steam = Game("steam\steam.exe")
+        Game("steam\steamapps\common\arma 2\arma2.exe")
+        Write("DOWconfig.cfg", "[config]", "OfpPath=" & Windows(Folder) & "\games\ofp\flashpoint.exe",
+              "ArmaPath=" & Game("games\a1\arma.exe"), "Arma2Path=" & Game("games\a2\arma2.exe"),
+              "Arma2SteamPath=" & steam, "OnSteamPath=steamapps\common\arma 2\arma2.exe",
+              "DefaultGame=2", "Closebox=0", "ArmaSteamID=33900", "ForceSLI=1", "ForceCore=2",
+              "AddonFolder2=@cba", "AddonFolder2=@ace", "AddonFolder4=@a2mod",
+              "ModSoundFolder2=@jsrs", "ModSoundFolder4=@a2snd")
+        Write("servers.cfg", "[servers list]", "server=Local One||127.0.0.1||2302||secret", "server=Local Two||localhost||2402||")
+        For Each profile In profiles
+            Write("Profiles\" & profile(0) & ".cfg", profile.Skip(1).Select(Function(line) line.Replace("%folder%", Windows(Folder))).ToArray())
+        Next
+        Return Start()
+    End Function
+
+    Function Started(ByVal relative As String) As String
+        Return Read(relative.Substring(0, relative.LastIndexOf("\") + 1) & "started.txt").Trim()
     End Function
 End Module

@@ -30,31 +30,6 @@ Public Class MainWindowTests
             End Sub)
     End Sub
 
-    ''' <summary>
-    ''' A launcher with the four games (the first one's path naming nothing), addons and sound mods
-    ''' of games 2 and 4, two servers and the profiles given as name and lines.
-    ''' </summary>
-    Private Function Launch(ByVal ParamArray profiles()() As String) As zenroRa.Main
-        Fresh()
-        Dim steam = Game("steam\steam.exe")
-        Game("steam\steamapps\common\arma 2\arma2.exe")
-        Write("DOWconfig.cfg", "[config]", "OfpPath=" & Windows(Folder) & "\games\ofp\flashpoint.exe",
-              "ArmaPath=" & Game("games\a1\arma.exe"), "Arma2Path=" & Game("games\a2\arma2.exe"),
-              "Arma2SteamPath=" & steam, "OnSteamPath=steamapps\common\arma 2\arma2.exe",
-              "DefaultGame=2", "Closebox=0", "ArmaSteamID=33900", "ForceSLI=1", "ForceCore=2",
-              "AddonFolder2=@cba", "AddonFolder2=@ace", "AddonFolder4=@a2mod",
-              "ModSoundFolder2=@jsrs", "ModSoundFolder4=@a2snd")
-        Write("servers.cfg", "[servers list]", "server=Local One||127.0.0.1||2302||secret", "server=Local Two||localhost||2402||")
-        For Each profile In profiles
-            Write("Profiles\" & profile(0) & ".cfg", profile.Skip(1).Select(Function(line) line.Replace("%folder%", Windows(Folder))).ToArray())
-        Next
-        Return Start()
-    End Function
-
-    Private Function Started(ByVal relative As String) As String
-        Return Read(relative.Substring(0, relative.LastIndexOf("\") + 1) & "started.txt").Trim()
-    End Function
-
     <Fact>
     Sub ChoosingAProfileLoadsIt()
         Run(Sub()
