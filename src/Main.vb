@@ -378,6 +378,7 @@ TrapError:
         StripArmaPath.Text = VarsCfg.IsDefault
         StripArmaPath.ForeColor = StripProfile.ForeColor
         SoundRdy.SelectedIndex = -1
+        VarsCfg.OldSelected = -1
 
         ServerList.ClearSelection()
         VarsCfg.JoinServer = VarsCfg.LangShowServerName2

@@ -146,6 +146,7 @@ Public Class Profiles
             CustomParam.Items.Clear()
             CustomGame.Text = ""
             SoundRdy.SelectedIndex = -1
+            OldSelected = -1
             JoinServerOption.SelectedIndex = -1
             strGame = ListProfiles.SelectedItem.ToString
 

@@ -8,6 +8,6 @@ Module ShellOnMono
     Function Shell(ByVal PathName As String, Optional ByVal Style As AppWinStyle = AppWinStyle.MinimizedFocus) As Integer
         Dim ExeEnd As Integer = InStr(PathName & " ", ".exe ", CompareMethod.Text) + 3
         If ExeEnd = 3 Then ExeEnd = Len(PathName)
-        Return Process.Start(Trim(Left(PathName, ExeEnd)), Trim(Mid(PathName, ExeEnd + 1))).Id
+        Return System.Diagnostics.Process.Start(Trim(Left(PathName, ExeEnd)), Trim(Mid(PathName, ExeEnd + 1))).Id
     End Function
 End Module

@@ -65,7 +65,7 @@ Friend Module Launcher
             Messages.Add(CStr(kind.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
             Dim buttons = CType(kind.GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), Button())
             Dim choice = buttons.Where(Function(b) b IsNot Nothing).ToList()
-            Dim pick = If(choice.FirstOrDefault(Function(b) b.DialogResult = Reply), choice.First())
+            Dim pick = If(choice.FirstOrDefault(Function(b) b.Text.Replace("&", "") = Reply.ToString()), choice.First())
             pick.PerformClick()
         Next
     End Sub
@@ -147,7 +147,7 @@ Friend Module Launcher
         Dim target = Path.Combine(Folder, relative.Replace("\", "/"))
         Directory.CreateDirectory(Path.GetDirectoryName(target))
         File.Copy(Path.Combine(Stubs, "game.exe"), target)
-        Process.Start("chmod", "+x """ & target & """").WaitForExit()
+        Diagnostics.Process.Start("chmod", "+x """ & target & """").WaitForExit()
         Return Windows(target)
     End Function
 
