@@ -34,7 +34,7 @@ Public Class ManualAdd
         FolderBrowserDialog1.ShowNewFolderButton = True
 
         If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim fullPath As String = FolderBrowserDialog1.SelectedPath 'path
+            Dim fullPath As String = FolderBrowserDialog1.SelectedPath.Replace("/", "\") 'path
             ' Keeps only the last folder name, e.g. "C:\Game\Addons\MyAddon" gives "MyAddon"; a
             ' path ending in "\" gives an empty name.
             If InStrRev(fullPath, "\") <> 0 Then
