@@ -100,7 +100,7 @@ Public Class ManageFav
 
             If Main.ServerList.Item(1, ListOfServerManage.SelectedIndex).Value <> "" Then
 
-                If IsNumeric(Main.ServerList.Item(1, ListOfServerManage.SelectedIndex).Value) Then
+                If IsNumeric(Replace(Main.ServerList.Item(1, ListOfServerManage.SelectedIndex).Value, ".", "")) Then
                     Dim TMPSERVER As String() = Split(Main.ServerList.Item(1, ListOfServerManage.SelectedIndex).Value, ".")
                     IP1.Text = TMPSERVER(0)
 
@@ -289,40 +289,8 @@ Public Class ManageFav
             ListOfServerManage.SelectedIndex = -1
 
         Else
-            If ListOfServerManage.SelectedIndices.Count > 0 Then
-                ServName.Text = Main.ServerList.Item(0, ListOfServerManage.SelectedIndex).Value
-                Port.Text = Main.ServerList.Item(2, ListOfServerManage.SelectedIndex).Value
-
-                If Main.ServerList.Item(1, ListOfServerManage.SelectedIndex).Value <> "" Then
-                    Dim TMPSERVER As String() = Split(Main.ServerList.Item(1, ListOfServerManage.SelectedIndex).Value, ".")
-                    IP1.Text = TMPSERVER(0)
-
-                    If UBound(TMPSERVER) > 0 Then
-                        IP2.Text = TMPSERVER(1)
-                    Else
-                        IP2.Text = "0"
-                    End If
-
-                    If UBound(TMPSERVER) > 1 Then
-                        IP3.Text = TMPSERVER(2)
-                    Else
-                        IP3.Text = "0"
-                    End If
-
-                    If UBound(TMPSERVER) > 2 Then
-                        IP4.Text = TMPSERVER(3)
-                    Else
-                        IP4.Text = "0"
-                    End If
-
-                Else
-                    IP1.Text = "0"
-                    IP2.Text = "0"
-                    IP3.Text = "0"
-                    IP4.Text = "0"
-                End If
-
-            End If
+            ' The selected row's fields are read back from the grid, as on selecting it.
+            ListOfServerManage_SelectedIndexChanged(sender, e)
         End If
 
         ' "list" re-enables the list, then "buttons" sets Edit and Delete to match the selection,
