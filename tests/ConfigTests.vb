@@ -22,6 +22,9 @@ Public Class ConfigTests
                 config.ArmaPath.Text = Windows(Folder) & "\games\a1\nothing.exe"
                 Assert.EndsWith("(*invalid path)", config.LabArmaPath.Text)
                 Assert.DoesNotContain(zenroRa.VarsCfg.TitGame2, config.DefGame.Items.Cast(Of String)())
+                Write("games\a1\readme.txt", "not a game")
+                config.ArmaPath.Text = Windows(Folder) & "\games\a1\readme.txt"
+                Assert.EndsWith("(*invalid path)", config.LabArmaPath.Text)
                 config.ArmaPath.Text = ""
                 Assert.Equal(zenroRa.VarsCfg.GameArmaSpath, config.LabArmaPath.Text)
             End Sub)
