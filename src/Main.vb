@@ -1144,28 +1144,12 @@ TrapError:
         Dim ttlTimes As Integer
         Dim ttlMS As String = "n/a"
         Dim ttlTTL As String = "n/a"
-        Dim strhttp As String
 
         ttlTimes = 0
 
         If My.Computer.Network.IsAvailable = True Then
             'Check connection
             Try
-                strhttp = ""
-                strhttp = Replace(strURL, ".", "")
-                strhttp = Replace(strhttp, ":", "")
-
-                If IsNumeric(strhttp) Then
-                    strhttp = ""
-                Else
-                    If Len(strhttp) > 6 Then
-                        strhttp = Strings.Left(strhttp, 6)
-                        If LCase(strhttp) = "http://" Or LCase(strhttp) = "ftp://" Then
-                            strhttp = ""
-                        End If
-                    End If
-                End If
-
                 ' Up to 5 attempts, each check waiting up to 2900 ms, so an unreachable host can
                 ' hold the UI for about 5 x 2900 ms = 14.5 s.
                 Do While ttlMS = "n/a" And ttlTimes < 5
