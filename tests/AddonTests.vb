@@ -1,9 +1,5 @@
 Public Class AddonTests
 
-    Private Function Listed(ByVal list As ListBox) As String()
-        Return list.Items.Cast(Of Object)().Select(Function(item) CStr(item)).ToArray()
-    End Function
-
     ''' <summary>The launcher's addon manager for the game whose button is given.</summary>
     Private Function Manage(ByVal choose As Func(Of zenroRa.SelectGame, Button)) As zenroRa.ManageAddon
         Launch()

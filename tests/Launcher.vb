@@ -140,13 +140,13 @@ Friend Module Launcher
     End Sub
 
     ''' <summary>
-    ''' Puts the game stand-in from stubs/ in the folder under the given relative name and gives
-    ''' back its path in the launcher's own backslash form.
+    ''' Puts a stand-in from stubs/ (the game's by default) in the folder under the given relative
+    ''' name and gives back its path in the launcher's own backslash form.
     ''' </summary>
-    Function Game(ByVal relative As String) As String
+    Function Game(ByVal relative As String, Optional ByVal stub As String = "game.exe") As String
         Dim target = Path.Combine(Folder, relative.Replace("\", "/"))
         Directory.CreateDirectory(Path.GetDirectoryName(target))
-        File.Copy(Path.Combine(Stubs, "game.exe"), target)
+        File.Copy(Path.Combine(Stubs, stub), target)
         Diagnostics.Process.Start("chmod", "+x """ & target & """").WaitForExit()
         Return Windows(target)
     End Function
@@ -202,6 +202,10 @@ Friend Module Launcher
             Write("Profiles\" & profile(0) & ".cfg", profile.Skip(1).Select(Function(line) line.Replace("%folder%", Windows(Folder))).ToArray())
         Next
         Return Start()
+    End Function
+
+    Function Listed(ByVal list As ListBox) As String()
+        Return list.Items.Cast(Of Object)().Select(Function(item) CStr(item)).ToArray()
     End Function
 
     Function Started(ByVal relative As String) As String

@@ -11,10 +11,6 @@ Public Class ProfilesTests
         Return Forms.Profiles
     End Function
 
-    Private Function Listed(ByVal list As ListBox) As String()
-        Return list.Items.Cast(Of Object)().Select(Function(item) CStr(item)).ToArray()
-    End Function
-
     <Fact>
     Sub ProfilesListsEveryProfileAndClosingRefreshesMain()
         Run(Sub()
@@ -182,9 +178,7 @@ Public Class ProfilesTests
     Sub HelpShowsTheParametersPageAndItsLinkOpensTheBrowser()
         Run(Sub()
                 Dim profiles = OpenProfiles()
-                Directory.CreateDirectory(Path.Combine(Folder, "bin"))
-                File.Copy(Path.Combine(Stubs, "xdg-open"), Path.Combine(Folder, "bin/xdg-open"))
-                Diagnostics.Process.Start("chmod", "+x " & Path.Combine(Folder, "bin/xdg-open")).WaitForExit()
+                Game("bin\xdg-open", "xdg-open")
                 Dim searched = Environment.GetEnvironmentVariable("PATH")
                 Environment.SetEnvironmentVariable("PATH", Path.Combine(Folder, "bin") & ":" & searched)
                 Try
