@@ -85,6 +85,8 @@ Public Class ManageFav
     End Sub
 
     Private Sub ListOfServerManage_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListOfServerManage.MouseDoubleClick
+        ' Only a selected row can be edited.
+        If ListOfServerManage.SelectedIndices.Count = 0 Then Exit Sub
         FavEditMode = "edit"
         SwithPanel("edit")
     End Sub
@@ -131,19 +133,19 @@ Public Class ManageFav
                     ServURL.Text = Main.ServerList.Item(1, ListOfServerManage.SelectedIndex).Value
                 End If
 
-                ' The password is only refreshed when the row has an address.
-                If Main.ServerList.Item(5, ListOfServerManage.SelectedIndex).Value <> "" Then
-                    UsePass.Text = Main.ServerList.Item(5, ListOfServerManage.SelectedIndex).Value
-                Else
-                    UsePass.Text = ""
-                End If
-
-
             Else
                 IP1.Text = "0"
                 IP2.Text = "0"
                 IP3.Text = "0"
                 IP4.Text = "0"
+                ServURL.Text = ""
+            End If
+
+            ' The password is refreshed for every row, with or without an address.
+            If Main.ServerList.Item(5, ListOfServerManage.SelectedIndex).Value <> "" Then
+                UsePass.Text = Main.ServerList.Item(5, ListOfServerManage.SelectedIndex).Value
+            Else
+                UsePass.Text = ""
             End If
 
         End If

@@ -86,6 +86,20 @@ Public Class FavoritesTests
     End Sub
 
     <Fact>
+    Sub DoubleClickEditsOnlyASelectedRow()
+        Run(Sub()
+                Dim favorites = OpenFavorites()
+                Dim doubleClick = Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                      Invoke(favorites.ListOfServerManage, {New MouseEventArgs(MouseButtons.Left, 2, 5, 100, 0)})
+                doubleClick()
+                Assert.False(favorites.GrpManFavData.Enabled)
+                favorites.ListOfServerManage.SelectedIndex = 0
+                doubleClick()
+                Assert.True(favorites.GrpManFavData.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub TheAddressIsBuiltFromTheBoxesOrTheUrl()
         Run(Sub()
                 Dim favorites = OpenFavorites()
