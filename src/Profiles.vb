@@ -204,7 +204,7 @@ Public Class Profiles
             Catch ex As Exception
                 MsgBox("Error!" & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical)
             Finally
-
+                If sr IsNot Nothing Then sr.Close()
             End Try
         Else
 
@@ -281,7 +281,7 @@ Public Class Profiles
                 Next j
             Case "profilegame"
                 StrValue = Replace(StrValue, "ProfileGame=", "", 1, , CompareMethod.Text)
-                Select Case Str(StrValue)
+                Select Case StrValue
                     Case "1"
                         SelectGameop(VarsCfg.TitGame1)
                         GameLogo.Image = VarsCfg.GetGameBanner(1)

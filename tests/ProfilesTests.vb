@@ -4,8 +4,8 @@ Public Class ProfilesTests
                                           "CustomParam=nologs", "CustomParam=", "server=Local Two"}
     Private ReadOnly Beta As String() = {"Beta", "SkipIntro=1", "GameID=2", "Addon=@ace"}
 
-    Private Function OpenProfiles() As zenroRa.Profiles
-        Launch(Alpha, Beta)
+    Private Function OpenProfiles(ByVal ParamArray more()() As String) As zenroRa.Profiles
+        Launch({Alpha, Beta}.Concat(more).ToArray())
         Forms.Main.ButProfiles.PerformClick()
         Pump()
         Return Forms.Profiles
@@ -29,7 +29,7 @@ Public Class ProfilesTests
     <Fact>
     Sub SelectingAProfileShowsItsData()
         Run(Sub()
-                Dim profiles = OpenProfiles()
+                Dim profiles = OpenProfiles({"Gamma", "ProfileGame=4"})
                 Assert.Equal({zenroRa.VarsCfg.TitGame4, zenroRa.VarsCfg.TitGame3, zenroRa.VarsCfg.TitGame2, "Custom"}, profiles.SetGame.Items.Cast(Of String)())
                 profiles.ListProfiles.SelectedItem = "Alpha"
                 Assert.Equal("Alpha", profiles.ProfName.Text)
@@ -46,6 +46,9 @@ Public Class ProfilesTests
                 Assert.Equal(zenroRa.VarsCfg.TitGame2, profiles.SetGame.SelectedItem)
                 Assert.Equal({"@ace", "@cba"}, Listed(profiles.AddonRdy))
                 Assert.Equal(-1, profiles.JoinServerOption.SelectedIndex)
+
+                profiles.ListProfiles.SelectedItem = "Gamma"
+                Assert.Equal(zenroRa.VarsCfg.TitGame4, profiles.SetGame.SelectedItem)
             End Sub)
     End Sub
 
