@@ -25,8 +25,9 @@ Public Class Main
         'Initialization of the app using the variabilies of config
         VarsCfg.InitCfg = 1
 
+        Dim objReader As System.IO.StreamReader = Nothing
         Try
-            Dim objReader As New System.IO.StreamReader(VarsCfg.ApplicationPath & "\DOWconfig.cfg")
+            objReader = New System.IO.StreamReader(VarsCfg.ApplicationPath & "\DOWconfig.cfg")
             'Read and load all value of the config
             Do While strRow IsNot Nothing
                 strRow = objReader.ReadLine()
@@ -126,7 +127,7 @@ Public Class Main
             VarsCfg.InitCfg = 0
             Config.Show(Me)
         Finally
-
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
         'End initialization of the config
 
@@ -203,8 +204,9 @@ Public Class Main
         End If
 
         'Read SERVER and load in grid
+        Dim readerServer As System.IO.StreamReader = Nothing
         Try
-            Dim readerServer As New System.IO.StreamReader(VarsCfg.ApplicationPath & "\servers.cfg")
+            readerServer = New System.IO.StreamReader(VarsCfg.ApplicationPath & "\servers.cfg")
             strRow = "none"
             Do While strRow IsNot Nothing
                 strRow = readerServer.ReadLine()
@@ -216,7 +218,7 @@ Public Class Main
         Catch ex As Exception
             MsgBox("Error!" & vbCrLf & vbCrLf & ex.Message, vbCritical)
         Finally
-
+            If readerServer IsNot Nothing Then readerServer.Close()
         End Try
 
         ' Starts with no server. JoinServer holds the placeholder LangShowServerName2, which
@@ -249,7 +251,7 @@ Public Class Main
         temp_Str = Split(strLine, "||")
 
         ServerList.Item(0, (VarsCfg.serverscount)).Value = temp_Str(0)
-        ServerList.Item(1, (VarsCfg.serverscount)).Value = temp_Str(1)
+        If UBound(temp_Str) > 0 Then ServerList.Item(1, (VarsCfg.serverscount)).Value = temp_Str(1)
 
         If UBound(temp_Str) > 1 Then
             If temp_Str(2) <> "" Then
@@ -391,8 +393,9 @@ TrapError:
         Dim Profilename As String
         Profilename = ListProfiles.SelectedItem.ToString
 
+        Dim objProfiles As System.IO.StreamReader = Nothing
         Try
-            Dim objProfiles As New System.IO.StreamReader(VarsCfg.ApplicationPath & "\Profiles\" & Profilename & ".cfg")
+            objProfiles = New System.IO.StreamReader(VarsCfg.ApplicationPath & "\Profiles\" & Profilename & ".cfg")
             Do While strRow IsNot Nothing
                 strRow = objProfiles.ReadLine()
 
@@ -460,7 +463,7 @@ TrapError:
         Catch ex As Exception
             MsgBox(VarsCfg.MainReadProfile & vbCrLf & vbCrLf & ex.Message, vbCritical)
         Finally
-
+            If objProfiles IsNot Nothing Then objProfiles.Close()
         End Try
 
         strPath = ""
