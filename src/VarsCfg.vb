@@ -1029,9 +1029,9 @@ Module VarsCfg
     End Function
 
     ''' <summary>
-    ''' Checks ApplicationPath\&lt;StrFile&gt; exactly as given. With "make" it creates an empty
-    ''' ApplicationPath\&lt;StrFile&gt;.cfg. The result is False whenever the checked name was
-    ''' missing. A creation failure ends the application after the message.
+    ''' Checks ApplicationPath\&lt;StrFile&gt; exactly as given. With "make" it creates that file
+    ''' empty. The result is False whenever the checked name was missing. A creation failure ends
+    ''' the application after the message.
     ''' </summary>
     Function CheckExistingFile(ByVal StrFile, ByVal StrMakeIt)
         CheckExistingFile = False
@@ -1039,7 +1039,7 @@ Module VarsCfg
             Select Case LCase(StrMakeIt)
                 Case "make"
                     Try
-                        Dim strNewProfileNameSource As String = ApplicationPath & "\" & StrFile & ".cfg"
+                        Dim strNewProfileNameSource As String = ApplicationPath & "\" & StrFile
                         Dim objwriterPro As New System.IO.StreamWriter(strNewProfileNameSource)
                         objwriterPro.Close()
                     Catch ex As Exception
