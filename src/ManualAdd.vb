@@ -50,15 +50,15 @@ Public Class ManualAdd
     End Sub 'path browser
 
     Private Sub ManAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManAdd.Click
-        Dim aiudb As Boolean = False 'list if no dupplicate
+        Dim AlreadyListed As Boolean = False 'list if no dupplicate
         For i As Integer = 1 To ManageAddon.ListBoxAddons.Items.Count
             ' The comparison ignores case, so "MyAddon" and "myaddon" count as the same entry; an
             ' empty list skips the loop.
             If LCase(ManageAddon.ListBoxAddons.Items.Item(i - 1)) = LCase(AddFolder.Text) Then 'check if adde is in list
-                aiudb = True 'if in list true
+                AlreadyListed = True 'if in list true
             End If
         Next
-        If aiudb = True Then
+        If AlreadyListed = True Then
             MsgBox(ManualAddAlreadyFolder, MsgBoxStyle.Information) 'call lang
         Else
             ManageAddon.ListBoxAddons.Items.Add(AddFolder.Text) 'add to list
@@ -68,13 +68,13 @@ Public Class ManualAdd
     End Sub 'add addon
 
     Private Sub ManAddSound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManAddSound.Click
-        Dim aiudb As Boolean = False 'list if no dupplicate
+        Dim AlreadyListed As Boolean = False 'list if no dupplicate
         For i As Integer = 1 To ManageAddon.ListBoxSounds.Items.Count
             If LCase(ManageAddon.ListBoxSounds.Items.Item(i - 1)) = LCase(AddFolder.Text) Then 'check if adde is in list
-                aiudb = True 'if in list true
+                AlreadyListed = True 'if in list true
             End If
         Next
-        If aiudb = True Then
+        If AlreadyListed = True Then
             MsgBox(ManualAddAlreadySFolder, MsgBoxStyle.Information) 'call lang
         Else
             ManageAddon.ListBoxSounds.Items.Add(AddFolder.Text) 'add to list

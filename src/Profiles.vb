@@ -359,13 +359,13 @@ Public Class Profiles
         ' Edit mode is entered only with a profile selected, and the list stays disabled until the
         ' edit is saved or cancelled, so this index is valid.
         x = ListProfiles.Items.Item(ListProfiles.SelectedIndex)
-        ' PhiFileChange tells WriteChanges that the list entry must be re-placed. The comparison
+        ' ProfileRenamed tells WriteChanges that the list entry must be re-placed. The comparison
         ' ignores case, so a change only in letter case skips the rename and the file keeps its
         ' old casing.
-        PhiFileChange = 0
+        ProfileRenamed = 0
         If LCase(x) <> LCase(ProfName.Text) Then
 
-            PhiFileChange = 1
+            ProfileRenamed = 1
             Try
                 ' RenameFile takes a bare new name, not a path. If it fails, for example because
                 ' the target already exists, nothing is written.
@@ -493,7 +493,7 @@ Public Class Profiles
         ' The list is Sorted, so the renamed entry is removed and re-added to land in order, and
         ' its new index is searched for. Renaming "Alpha" to "Zulu" in a list of 3 moves it from
         ' index 0 to index 2. If no match is found, i stays -1.
-        If PhiFileChange <> 0 Then
+        If ProfileRenamed <> 0 Then
             ListProfiles.Items.Remove(ListProfiles.Items.Item(i))
             ListProfiles.Items.Add(strFileName)
             i = -1

@@ -55,7 +55,7 @@ Module VarsCfg
     Public ArrayAddons(0) 'Favorites Array
     Public ArrayParam(0) 'Params Array
 
-    Public PhiFileChange As Integer = 0
+    Public ProfileRenamed As Integer = 0
 
     Public OldSelected As Integer = -1
     Public WarningColor As Color = Color.DarkRed
@@ -74,7 +74,7 @@ Module VarsCfg
     Public FormSizeStatus As String = "closed"
     Public FavEditMode As String = ""
 
-    Public condition As Boolean = False
+    Public LoadingConfig As Boolean = False
     Public DefCloseBox As Boolean = True
 
     ''' <summary>
