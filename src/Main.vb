@@ -1,6 +1,6 @@
 Public Class Main
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButConfig.Click
+    Private Sub ButConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButConfig.Click
         Config.Show(Me)
     End Sub
 
@@ -884,7 +884,7 @@ TrapError:
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbout.Click
+    Private Sub ButAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbout.Click
         About.Show(Me)
     End Sub
 
@@ -948,7 +948,7 @@ TrapError:
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButTest.Click
+    Private Sub ButTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButTest.Click
         ' The warning is built first and is then appended after the command line below.
         If ButEngage.Enabled = False Then
             VarsCfg.CallHelpMSG = vbCrLf & vbCrLf & "WARNING!" & vbCrLf & "Game path not found you can't launch to the game, please check the correct path on Config screen."
@@ -960,7 +960,7 @@ TrapError:
         help.Show(Me)
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButFavorites.Click
+    Private Sub ButFavorites_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButFavorites.Click
         ManageFav.Show(Me)
     End Sub
 
@@ -1207,7 +1207,7 @@ TrapError:
         GetPing(-1)
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButUnsel2.Click
+    Private Sub ButUnsel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButUnsel2.Click
         'UnsetServer
         ServerList.ClearSelection()
         VarsCfg.JoinServer = VarsCfg.LangShowServerName2

@@ -69,7 +69,7 @@ Public Class ManageAddon
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCancel.Click
+    Private Sub ButCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCancel.Click
         'do not save changes... just close the windows
         Me.Close()
     End Sub

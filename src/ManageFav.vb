@@ -360,7 +360,7 @@ Public Class ManageFav
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButPaste.Click
+    Private Sub ButPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButPaste.Click
         ' The hidden ForPaste box reads clipboard text through TextBox.Paste. It is emptied first
         ' so that only the clipboard text remains.
         ForPaste.Text = ""

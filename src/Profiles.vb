@@ -504,7 +504,7 @@ Public Class Profiles
 
         GoUnEditProfile(i)
     End Sub
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddCustomLine.TextChanged
+    Private Sub AddCustomLine_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddCustomLine.TextChanged
         ' A lone "-" is rejected like an empty line.
         If AddCustomLine.Text <> "" And AddCustomLine.Text <> "-" Then
             ButAdd.Enabled = True
@@ -520,7 +520,7 @@ Public Class Profiles
             AddCustomLine.Text = ""
         End If
     End Sub
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRemove.Click
+    Private Sub ButRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRemove.Click
         If CustomParam.SelectedIndices.Count > 0 Then
             CustomParam.Items.RemoveAt(CustomParam.SelectedIndex)
         End If
@@ -540,7 +540,7 @@ Public Class Profiles
             ButRemove.Enabled = False
         End If
     End Sub
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCut.Click
+    Private Sub ButCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCut.Click
         Dim x As String
         If CustomGame.Text <> "" Then
             OpenFileDialog1.InitialDirectory = CustomGame.Text

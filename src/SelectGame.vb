@@ -1,27 +1,24 @@
 Public Class SelectGame
 
-    ''' <summary>
-    ''' GoGame4 sets game 4; each button's number matches its control name.
-    ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame4.Click
+    Private Sub GoGame4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame4.Click
         VarsCfg.TempGame = 4
         ManageAddon.Show(Main)
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame3.Click
+    Private Sub GoGame3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame3.Click
         VarsCfg.TempGame = 3
         ManageAddon.Show(Main)
         Me.Close()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame2.Click
+    Private Sub GoGame2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame2.Click
         VarsCfg.TempGame = 2
         ManageAddon.Show(Main)
         Me.Close()
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame1.Click
+    Private Sub GoGame1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoGame1.Click
         VarsCfg.TempGame = 1
         ManageAddon.Show(Main)
         Me.Close()
