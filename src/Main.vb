@@ -542,14 +542,11 @@ TrapError:
         End If
 
         ChkQueen.Enabled = True
-        Dim strGoodp2 As String
 
         ' ChkQueen is enabled only when a DBE1 subfolder exists. The folder in CustomGame is
         ' searched when it is empty or holds anything other than the StripCustomGame text;
         ' otherwise cfgGamePath is searched. CreateCommandLine adds DBE1 only while the box is
         ' enabled.
-        strGoodp2 = VarsCfg.MakeClosePath(VarsCfg.cfgGamePath) & "DBE1\"
-        strPath = VarsCfg.MakeClosePath(VarsCfg.cfgGamePath) & "DBE1\"
 
         If CustomGame.Text = "" Or LCase(CustomGame.Text) <> LCase(VarsCfg.StripCustomGame) Then
             strPath = Dir(VarsCfg.MakeClosePath(CustomGame.Text) & "DBE1\", vbDirectory)

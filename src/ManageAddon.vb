@@ -80,8 +80,6 @@ Public Class ManageAddon
 
     Private Sub ButSaveAddons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSaveAddons.Click
 
-        Dim AlreadyFound As Boolean = False
-
         ' Column 0 is never filled, matching the loops that read this table from column 1.
         Dim NewArray(1, 0) As Object
 

@@ -541,7 +541,6 @@ Public Class Profiles
         End If
     End Sub
     Private Sub ButCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCut.Click
-        Dim x As String
         If CustomGame.Text <> "" Then
             OpenFileDialog1.InitialDirectory = CustomGame.Text
         Else
@@ -554,8 +553,6 @@ Public Class Profiles
         OpenFileDialog1.FileName = "*.*"
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            x = OpenFileDialog1.FileName
-
             CustomGame.Text = OpenFileDialog1.FileName
         End If
     End Sub
