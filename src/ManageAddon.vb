@@ -225,7 +225,7 @@ Public Class ManageAddon
             Next
             If AlreadyFound = False Then
                 Me.ListBoxSounds.Items.Add(Me.ListBoxAddons.SelectedItems.Item(xt - 1).ToString)
-                NewArray(Me.ListBoxAddons.SelectedIndices.Item(xt - 1).ToString) = 1
+                NewArray(Me.ListBoxAddons.SelectedIndices.Item(xt - 1)) = 1
             End If
         Next
 
@@ -261,7 +261,7 @@ Public Class ManageAddon
             Next
             If AlreadyFound = False Then
                 Me.ListBoxAddons.Items.Add(Me.ListBoxSounds.SelectedItems.Item(xt - 1).ToString)
-                NewArray(Me.ListBoxSounds.SelectedIndices.Item(xt - 1).ToString) = 1
+                NewArray(Me.ListBoxSounds.SelectedIndices.Item(xt - 1)) = 1
             End If
         Next
 
@@ -282,7 +282,7 @@ Public Class ManageAddon
             Dim xt As Integer
 
             For xt = 1 To Me.ListBoxAddons.SelectedItems.Count
-                NewArray(Me.ListBoxAddons.SelectedIndices.Item(xt - 1).ToString) = 1
+                NewArray(Me.ListBoxAddons.SelectedIndices.Item(xt - 1)) = 1
             Next
 
             For index As Integer = UBound(NewArray) To 1 Step -1
@@ -303,7 +303,7 @@ Public Class ManageAddon
             Dim xt As Integer
 
             For xt = 1 To Me.ListBoxSounds.SelectedItems.Count
-                NewArray(Me.ListBoxSounds.SelectedIndices.Item(xt - 1).ToString) = 1
+                NewArray(Me.ListBoxSounds.SelectedIndices.Item(xt - 1)) = 1
             Next
 
             For index As Integer = UBound(NewArray) To 1 Step -1

@@ -149,7 +149,7 @@ Public Class ScanAddons
 
         For UBounda As Integer = 1 To ListBox1.SelectedItems.Count
             ManageAddon.ListBoxAddons.Items.Add(ListBox1.SelectedItems(UBounda - 1).ToString)
-            arSel(ListBox1.SelectedIndices(UBounda - 1).ToString) = 1
+            arSel(ListBox1.SelectedIndices(UBounda - 1)) = 1
         Next
 
         ' Removal runs from the highest index down, so each removal leaves the lower indices still
@@ -183,7 +183,7 @@ Public Class ScanAddons
 
         For UBounda As Integer = 1 To ListBox1.SelectedItems.Count
             ManageAddon.ListBoxSounds.Items.Add(ListBox1.SelectedItems(UBounda - 1).ToString)
-            arSel(ListBox1.SelectedIndices(UBounda - 1).ToString) = 1
+            arSel(ListBox1.SelectedIndices(UBounda - 1)) = 1
         Next
 
         ' Same reverse removal as the mod list button, here after adding to the sound list.
