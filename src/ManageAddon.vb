@@ -24,7 +24,7 @@ Public Class ManageAddon
 
         ' A game number outside 1 to 4 matched no case above. The main window is enabled again and
         ' the dialog closes before anything is loaded.
-        If TempGame < 1 Or TempGame > 4 Then
+        If TempGame < 1 Or TempGame > TotalGames Then
             Me.Title.Text = "Managing Addons for: *ERROR*"
             Me.GameLogo.Image = ImageContainer.Blank.Image
             Me.Update()

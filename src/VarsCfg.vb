@@ -5,8 +5,7 @@
 Module VarsCfg
 #Region "Vars"
     ''' <summary>
-    ''' Matches the four game IDs of TitGame1 to TitGame4. WriteMyConfig loops 1 To 4 on its own
-    ''' rather than reading this value, so both must change together.
+    ''' Matches the four game IDs of TitGame1 to TitGame4.
     ''' </summary>
     Public TotalGames As Integer = 4
     ''' <summary>
@@ -869,7 +868,7 @@ Module VarsCfg
             ' Addons are written grouped by game ID 1 to 4, in list order within each game. An
             ' entry whose game ID is outside 1 to 4 is left out of the file. Example: column 3
             ' holding (2, "@mymod") writes AddonFolder2=@mymod.
-            For intCar As Integer = 1 To 4
+            For intCar As Integer = 1 To TotalGames
                 ' Column 0 of ListOfAddons is skipped; entries start at column 1.
                 For intCarA As Integer = 1 To UBound(ListOfAddons, 2)
                     If ListOfAddons(0, intCarA) = intCar Then
@@ -881,7 +880,7 @@ Module VarsCfg
             objwriter.WriteLine("")
             objwriter.WriteLine("[sound mods]")
             ' Same grouping as the addons, written under ModSoundFolder<game ID> keys.
-            For intCar As Integer = 1 To 4
+            For intCar As Integer = 1 To TotalGames
                 For intCarA As Integer = 1 To UBound(ListOfSoundMod, 2)
                     If ListOfSoundMod(0, intCarA) = intCar Then
                         objwriter.WriteLine("ModSoundFolder" & intCar & "=" & ListOfSoundMod(1, intCarA))
