@@ -73,12 +73,10 @@ Public Class Profiles
     ''' </summary>
     Function ChkFile(ByVal strFile) As Object
         On Error Resume Next
-        Dim valPath As Object
         Dim strInput As Object
         strInput = Dir(strFile)
-        If LCase(Microsoft.VisualBasic.Right(strInput, 3)) = "exe" Then valPath = True Else valPath = False
+        If LCase(Microsoft.VisualBasic.Right(strInput, 3)) = "exe" Then ChkFile = True Else ChkFile = False
         On Error GoTo 0
-        ChkFile = valPath
     End Function
     Sub FillProfiles()
         Dim ProfName As String
