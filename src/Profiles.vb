@@ -122,7 +122,7 @@ Public Class Profiles
         Dim strGame As String
         Dim strLine As String
         Dim x, y As Integer
-        Dim sr As StreamReader
+        Dim sr As StreamReader = Nothing
         If ListProfiles.SelectedIndices.Count > 0 Then
             'Reset Campi
             ChkIntro.Checked = False
